@@ -168,11 +168,12 @@ Public Class DigiV00100F
             ' it, and the version label is not filled.
             sFoldersOrg = System.IO.Directory.GetDirectories(strFolderOrg1)
             For a = 0 To sFoldersOrg.Length - 1
-                ' Folders are picked by string order, not by date. With a save period of 30, a
-                ' folder whose name sorts before "today minus 30 days" as yyyyMMdd is deleted with
-                ' its contents. A folder named exactly on the cutoff day is kept, and so is any
-                ' longer name that starts with that day.
-                If Trim(sFoldersOrg(a)) < strFolderOrg1 & "\" & strDt Then
+                ' Folders are picked by the string order of their names, not by date. With a save
+                ' period of 30, a folder whose name sorts before "today minus 30 days" as yyyyMMdd
+                ' is deleted with its contents. A folder named exactly on the cutoff day is kept,
+                ' and so is any longer name that starts with that day. Only the name is compared,
+                ' whatever separator GetDirectories puts before it.
+                If IO.Path.GetFileName(Trim(sFoldersOrg(a))) < strDt Then
                     System.IO.Directory.Delete(sFoldersOrg(a), True)
                 End If
             Next
