@@ -35,7 +35,11 @@ Module submain
         If blnAuto Then
             DigiV00109F.ShowDialog()
         Else
-            DigiV00100F.ShowDialog()
+            Try
+                DigiV00100F.ShowDialog()
+            Catch ex As ObjectDisposedException
+                ' With no company name entered at the first start, the menu disposes itself in Load.
+            End Try
         End If
     End Sub
 
@@ -443,7 +447,6 @@ Module submain
                     End If
                     Dim strNippo As String = String.Join(vbCrLf, DigiV00200F.FncNippoLines())
                     Using pdNippo As New Drawing.Printing.PrintDocument, fntNippo As New Font(FontFamily.GenericSansSerif, 12)
-                        pdNippo.DocumentName = stcItem.StrDriverCD & "_" & stcItem.DatTimeS.ToString("yyyyMMddHHmmss")
                         AddHandler pdNippo.PrintPage, Sub(sender As Object, e As Drawing.Printing.PrintPageEventArgs) e.Graphics.DrawString(strNippo, fntNippo, Brushes.Black, e.MarginBounds)
                         pdNippo.Print()
                     End Using

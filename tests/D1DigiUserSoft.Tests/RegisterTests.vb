@@ -50,16 +50,17 @@ Public Class RegisterTests
     End Sub
 
     <Fact>
-    Public Sub CrewCodeThatIsNotANumberZeroOrTakenIsRefused()
+    Public Sub CrewThatIsNotANumberZeroTakenOrTooLongIsRefused()
         Using frm As DigiV00700F = Shown(New DigiV00700F)
             AddCrew(frm, "12", "山田太郎", "やまだ", 0)
             For Each strCode As String In {"1a", "-5", "0", "012"}
                 AddCrew(frm, strCode, "別人", "べつ", 0)
             Next
+            AddCrew(frm, "13", New String("長"c, 17), "ながい", 0)
             Assert.Equal(2, frm.FlxCrew.Rows.Count)
             Answer(DialogResult.No)
         End Using
-        Assert.Equal({MsgText("00018"), MsgText("00018"), MsgText("00023"), MsgText("00008")}, Messages.Take(4))
+        Assert.Equal({MsgText("00018"), MsgText("00018"), MsgText("00023"), MsgText("00008"), MsgText("00012")}, Messages.Take(5))
     End Sub
 
     <Fact>

@@ -108,8 +108,8 @@ Public Class ReportTests
 
     <Fact>
     Public Sub PrintingSelectedTripsLeavesOnePdfEachWithTheirValues()
-        Dim strPdfDir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim lstBefore As New HashSet(Of String)(If(Directory.Exists(strPdfDir), Directory.GetFiles(strPdfDir), New String() {}))
+        Dim strPdfDir As String = PdfFolder()
+        Dim lstBefore As New HashSet(Of String)(Directory.GetFiles(strPdfDir))
         Search("101", dtDay, dtDay.AddDays(1), Sub(lst)
                                                    lst.FlxRunList.Rows(1).Selected = True
                                                    lst.FlxRunList.Rows(2).Selected = True
@@ -131,6 +131,28 @@ Public Class ReportTests
         Assert.Contains("最高速度：70.0 km/h", strTexts(1))
         Assert.Empty(Messages)
     End Sub
+
+    <Fact>
+    Public Sub AutomaticReadingStartedWithPrintPrintsEachTripItReads()
+        Dim lstBefore As New HashSet(Of String)(Directory.GetFiles(PdfFolder))
+        Directory.Delete(Path.Combine(Root, "Data", "Public", "RecData"), True)
+        File.WriteAllLines(Path.Combine(Root, "DigiFile", "rec.d01"), {"trip," & Trip("山田太郎", 101, "1号車", 201, dtDay.AddHours(8), dtDay.AddHours(17.5), 123450, 125800, 853)})
+        CLS99999.flgAutoPrint = True
+        Using frm As DigiV00109F = Shown(New DigiV00109F)
+            WaitFor(Function() Directory.GetFiles(PdfFolder).Length > lstBefore.Count)
+        End Using
+        CLS99999.flgAutoPrint = False
+        Pump(1000)
+        Dim strNew As String = Directory.GetFiles(PdfFolder).Single(Function(f) Not lstBefore.Contains(f))
+        Assert.Contains("走行距離：235.0 km", Pdftotext(strNew))
+        Assert.Empty(Messages)
+    End Sub
+
+    Private Shared Function PdfFolder() As String
+        Dim strFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Directory.CreateDirectory(strFolder)
+        Return strFolder
+    End Function
 
     Private Shared Function Pdftotext(ByVal strPdf As String) As String
         Using p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", """" & strPdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
