@@ -7,18 +7,23 @@ Public Class MenuTests
     <Fact>
     Public Sub FirstStartAsksForTheCompanyAndShowsItWithTheVersion()
         WriteIni("CompanyName=")
+        Dim frmMenu As DigiV00100F = Nothing
         OnDialog("DigiV01200F", Sub(dlg)
                                     SetText(dlg, "TxtCompany", "新会社")
                                     Click(dlg, "CmdRegist")
                                 End Sub)
-        Using frm As DigiV00100F = Shown(New DigiV00100F)
-            Assert.Equal("会社名：新会社", frm.LblCompanyName.Text)
-            Dim ver As Version = GetType(DigiV00100F).Assembly.GetName.Version
-            Assert.Equal(String.Format("V{0:00}L{1:00}E{2:00}", ver.Major, ver.Minor, ver.Build), frm.lblVer.Text)
-            ' With no administrator, only administrator registration and End are on.
-            Assert.False(Ctl(Of Button)(frm, "CmdReport").Enabled)
-            Assert.True(Ctl(Of Button)(frm, "CmdManagementAdmin").Enabled)
-        End Using
+        OnDialog("DigiV00100F", Sub(dlg)
+                                    frmMenu = CType(dlg, DigiV00100F)
+                                    Assert.Equal("会社名：新会社", frmMenu.LblCompanyName.Text)
+                                    Dim ver As Version = GetType(DigiV00100F).Assembly.GetName.Version
+                                    Assert.Equal(String.Format("V{0:00}L{1:00}E{2:00}", ver.Major, ver.Minor, ver.Build), frmMenu.lblVer.Text)
+                                    ' With no administrator, only administrator registration and End are on.
+                                    Assert.False(Ctl(Of Button)(dlg, "CmdReport").Enabled)
+                                    Assert.True(Ctl(Of Button)(dlg, "CmdManagementAdmin").Enabled)
+                                    Click(dlg, "CmdEnd")
+                                End Sub)
+        submain.Main({})
+        Assert.NotNull(frmMenu)
         Assert.Equal("新会社", IniValue("CompanyName"))
         Assert.Empty(Messages)
     End Sub
@@ -31,6 +36,7 @@ Public Class MenuTests
         frm.Show()
         Pump()
         Assert.True(frm.IsDisposed)
+        Assert.Empty(Messages)
     End Sub
 
     <Fact>

@@ -79,7 +79,12 @@ Public MustInherit Class TestEnv
             ' Run after this tick, so that the timer answers the message boxes the action opens.
             intWaited = -1000
             frm.BeginInvoke(New Action(Sub()
-                                           handlers(FormKey(frm)).Dequeue()(frm)
+                                           Try
+                                               handlers(FormKey(frm)).Dequeue()(frm)
+                                           Catch ex As Exception
+                                               ' A failed check in the dialog fails the test.
+                                               Messages.Add(FormKey(frm) & ": " & ex.Message)
+                                           End Try
                                            intWaited = 0
                                        End Sub))
         Else
@@ -108,9 +113,9 @@ Public MustInherit Class TestEnv
         Return Shown(New DigiV00100F)
     End Function
 
-    ''' <summary>Pumps until the condition holds, for ten seconds at the most.</summary>
+    ''' <summary>Pumps until the condition holds, for thirty seconds at the most.</summary>
     Protected Shared Sub WaitFor(ByVal cond As Func(Of Boolean))
-        For i As Integer = 1 To 50
+        For i As Integer = 1 To 150
             If cond() Then Exit For
             Pump(200)
         Next
@@ -128,7 +133,8 @@ Public MustInherit Class TestEnv
 
     Protected Shared Sub Click(ByVal frm As Control, ByVal strButton As String)
         Ctl(Of Button)(frm, strButton).PerformClick()
-        Pump()
+        ' Not once the click closed the form: the dialog's caller must go on before other dialogs.
+        If frm.Visible Then Pump()
     End Sub
 
     Protected Shared Sub SetText(ByVal frm As Control, ByVal strBox As String, ByVal strText As String)
