@@ -225,12 +225,20 @@ Module submain
 #End Region
 
 #Region "文言・メッセージ"
+        Private Shared dicMsgFile As Dictionary(Of String, String)
+
+        '文言ファイル（起動中は変わらないので一度だけ読む）
+        Private Shared Function FncMsgIni() As Dictionary(Of String, String)
+            If dicMsgFile Is Nothing Then dicMsgFile = FncReadIni(gcMsgName)
+            Return dicMsgFile
+        End Function
+
         ''' <summary>
         ''' Sets the texts of the form's controls that the wording file names in the form's section.
         ''' </summary>
         Public Shared Function FncFormCtlMuteSet(ByVal frm As Form, ByRef strMsg As String) As Boolean
             Try
-                For Each kvp As KeyValuePair(Of String, String) In FncReadIni(gcMsgName)
+                For Each kvp As KeyValuePair(Of String, String) In FncMsgIni()
                     If kvp.Key.StartsWith(frm.Name & ".", StringComparison.OrdinalIgnoreCase) Then
                         For Each ctl As Control In frm.Controls.Find(kvp.Key.Substring(frm.Name.Length + 1), True)
                             ctl.Text = kvp.Value
@@ -251,7 +259,7 @@ Module submain
             Dim lstData As New List(Of String)
             Dim strValue As String = ""
             Try
-                Dim dicMsg As Dictionary(Of String, String) = FncReadIni(gcMsgName)
+                Dim dicMsg As Dictionary(Of String, String) = FncMsgIni()
                 Do While lstData.Count < intCount AndAlso dicMsg.TryGetValue(strFormName & "." & intGroup & "." & (lstData.Count + 1), strValue)
                     lstData.Add(strValue)
                 Loop
@@ -272,7 +280,7 @@ Module submain
         Private Shared Function FncShowMsg(ByVal strId As String, ByVal strDetail As String, ByRef strMsg As String) As Integer
             Try
                 'ボタン,アイコン,文言（\n は改行）
-                Dim strItem() As String = FncReadIni(gcMsgName)("Message." & strId).Split(New Char() {","c}, 3)
+                Dim strItem() As String = FncMsgIni()("Message." & strId).Split(New Char() {","c}, 3)
                 Return MessageBox.Show(strItem(2).Replace("\n", vbCrLf) & strDetail, gcMsgtitle, _
                                        CType([Enum].Parse(GetType(MessageBoxButtons), strItem(0)), MessageBoxButtons), _
                                        CType([Enum].Parse(GetType(MessageBoxIcon), strItem(1)), MessageBoxIcon))
