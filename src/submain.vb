@@ -261,7 +261,7 @@ Module submain
             Try
                 Dim dicMsg As Dictionary(Of String, String) = FncMsgIni()
                 Do While lstData.Count < intCount AndAlso dicMsg.TryGetValue(strFormName & "." & intGroup & "." & (lstData.Count + 1), strValue)
-                    lstData.Add(strValue)
+                    lstData.Add(strValue.Replace("\n", vbCrLf))
                 Loop
             Catch ex As Exception
                 strMsg = ex.Message

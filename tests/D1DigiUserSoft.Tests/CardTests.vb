@@ -74,6 +74,7 @@ Public Class CardTests
             Click(frm, "CmdCardInit")
         End Using
         Assert.Equal({"driver,0"}, File.ReadAllLines(Path.Combine(Root, "Reader", "card.txt")))
+        Assert.Equal("リーダライタに挿入されているカードを初期化します。" & vbCrLf & "よろしいですか？", Messages(0))
         Assert.Equal(MsgText("13000"), Messages(1))
     End Sub
 
