@@ -325,7 +325,7 @@ Partial Class DigiV00100F
         Me.GrpManagementCar.Size = New System.Drawing.Size(472, 112)
         Me.GrpManagementCar.TabIndex = 8
         Me.GrpManagementCar.TabStop = False
-        Me.GrpManagementCar.Text = "車両管理(&C)"
+        Me.GrpManagementCar.Text = "車両管理(&V)"
         '
         'LblManagementCar
         '

@@ -107,6 +107,7 @@ Public Class DigiV00100F
                 End Using
                 If CLS99999.gIntKanriNo = 0 Then
                     Close()
+                    Exit Sub
                 End If
             End If
 
@@ -144,6 +145,8 @@ Public Class DigiV00100F
                 DigiV01200F.ShowDialog()
                 DigiV01200F.Dispose()
                 If Trim(CLS99999.grGeneral.StrCompanyName) = "" Then
+                    ' Dispose raises no FormClosing, so the card DLL is closed here.
+                    If bDllInit Then DigiV99999.DTSA_Close(Me.Handle.ToInt32)
                     Me.Dispose()
                     Exit Sub
                 End If

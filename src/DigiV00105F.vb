@@ -92,6 +92,7 @@ Public Class DigiV00105F
         Dim lCount As Long
 
         Try
+            ReDim tbFlex(-1)
             For lCount = 0 To sTable.Length - 1
                 ReDim Preserve tbFlex(lCount)
                 tbFlex(lCount) = sTable(lCount)
@@ -271,7 +272,7 @@ Public Class DigiV00105F
             Dim lngFCnt As Long ''基本データ
             Dim msgAry() As String  '0:前 1:後
 
-            ReDim tbFlex(0)
+            ReDim tbFlex(-1)
             For lngFCnt = 0 To CLS99999.gdtBasic.Count - 1
 
                 ReDim Preserve tbFlex(lngFCnt)

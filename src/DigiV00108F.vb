@@ -342,10 +342,10 @@ Public Class DigiV00108F
         strDLLErr = ""
 
         Try
-            ' The array is reset before the loop so entries from an earlier read do not survive.
+            ' The array is emptied before the loop so entries from an earlier read do not survive.
             ' Each pass regrows it while keeping earlier trips, so tbFlex(i) matches
             ' dtsFileList(i).
-            ReDim tbFlex(0)
+            ReDim tbFlex(-1)
 
             For ii = 0 To CLS99999.dtsFileList.Length - 1
 

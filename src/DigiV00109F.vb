@@ -225,7 +225,7 @@ Public Class DigiV00109F
             Dircurrent = System.IO.Directory.GetCurrentDirectory()
 
             ' Turned off while a tick runs so no second tick starts during driver reads or
-            ' auto-printing; it is turned back on only at the end of a normal pass.
+            ' auto-printing; it is turned back on at the end of the pass, or after its error.
             tmAutoRead.Enabled = False
             ReDim stNippo(0)
 
@@ -251,9 +251,8 @@ Public Class DigiV00109F
                             ' not read again on the next tick.
                             System.IO.File.Move(f, f & ".bak")
                             CLS99999.FncDLLErr(iRet)
-                            ' Leaving here skips the re-enable at the end, so tmAutoRead stays off
-                            ' and polling stops.
-                            Exit Sub
+                            ' The other files of this pass are still read.
+                            Continue For
                         Else
                             ' The source file is deleted only after a good read, so each file is
                             ' read once.
@@ -289,12 +288,11 @@ Public Class DigiV00109F
                                     End If
                                 End If
                             Next lRet
-                            ' After the loop iRet holds only the last slot's result, so a code of
-                            ' 11 there is reported and the tick stops, even though 11 was accepted
-                            ' inside the loop.
-                            If iRet <> 0 Then
+                            ' After the loop iRet holds only the last slot's result; 11 was accepted
+                            ' inside the loop, so only another code is reported.
+                            If iRet <> 0 And iRet <> 11 Then
                                 CLS99999.FncDLLErr(iRet)
-                                Exit Sub
+                                Continue For
                             End If
                         End If
                     Next
@@ -324,6 +322,7 @@ Public Class DigiV00109F
         Catch ex As Exception
 
             CLS99999.FncRebootErrMsg("DigiV00109F.tmAutoRead_Tick", Err.Description, "")
+            tmAutoRead.Enabled = True
 
         End Try
 
@@ -436,24 +435,26 @@ Public Class DigiV00109F
 
         FncReadData = False
         Try
-            ' tbFlex always has at least one element after this, so later code can index it
-            ' without a Nothing check.
-            ReDim tbFlex(0)
+            ' tbFlex is never Nothing after this, so later code can loop over it without a
+            ' Nothing check.
+            ReDim tbFlex(-1)
             For lFileCnt = 0 To CLS99999.dtsFileList.Length - 1
-                ' Files that no longer exist are skipped. lCnt counts only the files that do
-                ' exist, so tbFlex indexes can differ from dtsFileList indexes.
+                ' Files that no longer exist or cannot be read are skipped. lCnt counts only the
+                ' files listed, so tbFlex indexes can differ from dtsFileList indexes.
                 If System.IO.File.Exists(CLS99999.dtsFileList(lFileCnt)) Then
                     '----2005/01/25------------------
                     iRet = DigiV99999.DTSA_OptionDataRead(CLS99999.dtsFileList(lFileCnt))
-                    ' A failed read is reported but the loop goes on, and the row is filled from
-                    ' whatever the basic info table holds.
+                    ' A failed read is reported and the file left out, so that no row shows what
+                    ' the basic info table still holds from another file.
                     If iRet <> 0 Then
                         CLS99999.FncDLLErr(iRet)
+                        Continue For
                     End If
 
                     iRet = DigiV99999.DTSA_GetOpt_BasicInfo(CLS99999.grOPTDATA_BASICINFO_TBL)
                     If iRet <> 0 Then
                         CLS99999.FncDLLErr(iRet)
+                        Continue For
                     End If
 
                     '----2005/01/25------------------

@@ -44,8 +44,9 @@ Public Class DigiV00700F
                     e.Cancel = True
                     Exit Sub
                 End If
-                If FncFlxToDataSet() Then
-                    CLS99999.FncMasterDataTableToText(CLS99999.grFileName.StrCrewMasterFile, strErrorMessage)
+                ' A failed copy or write keeps the form open with the edits.
+                If Not FncFlxToDataSet() OrElse Not CLS99999.FncMasterDataTableToText(CLS99999.grFileName.StrCrewMasterFile, strErrorMessage) Then
+                    e.Cancel = True
                 End If
             ElseIf ret = 2 Then '取消
                 ' Cancel keeps the form open with the edits intact. No (7) closes without writing.

@@ -619,6 +619,7 @@ Public Class DigiV00900F
                 If flgOutput = 0 Then
                     Instxt(i).Focus()
                 End If
+                Exit Function
             End If
 
             '【不正】重複チェック

@@ -16,6 +16,11 @@ Public Class Digiv00901F
                                 e.Cancel = True
                                 Exit Sub
                             End If
+                            If TxtPass1.Text <> TxtPass2.Text Then
+                                CLS99999.FncReadErrMsg("00027", StrErrCode)
+                                e.Cancel = True
+                                Exit Sub
+                            End If
                             Select Case Me.DigiV00900F.AdminNameFlag
                                 Case 1
                                     '管理者名

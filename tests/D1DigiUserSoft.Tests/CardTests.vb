@@ -112,6 +112,42 @@ Public Class CardTests
     End Sub
 
     <Fact>
+    Public Sub AutomaticReadingGoesOnPastAFileThatFails()
+        Dim strDigi As String = Path.Combine(Root, "DigiFile")
+        Dim strThird As String = Trip("鈴木花子", 102, "3号車", 203, dtDay.AddHours(9), dtDay.AddHours(10), 100, 200, 400)
+        Dim strFileError As String = MsgText("11000") & " (11003)"
+        Using frm As DigiV00109F = Shown(New DigiV00109F)
+            Dim fncCars As Func(Of String) = Function() String.Join(",", GridRows(frm.FlxRunList).Select(Function(r) r.Split("|"c)(3)))
+            ' a file that the driver refuses does not stop the good file beside it
+            File.WriteAllLines(Path.Combine(strDigi, "a.d01"), {"trip,x"})
+            File.WriteAllLines(Path.Combine(strDigi, "b.d01"), {"trip," & TwoTrips(0)})
+            WaitFor(Function() fncCars() <> "")
+            Assert.Equal("00000201", fncCars())
+            Assert.True(File.Exists(Path.Combine(strDigi, "a.d01.bak")))
+            ' a trip read before (code 11) is listed again, and reading goes on
+            File.WriteAllLines(Path.Combine(strDigi, "c.d01"), {"trip," & TwoTrips(0)})
+            File.WriteAllLines(Path.Combine(strDigi, "d.d01"), {"trip," & TwoTrips(1)})
+            WaitFor(Function() frm.FlxRunList.Rows.Count = 4)
+            Assert.Equal(4, frm.FlxRunList.Rows.Count)
+            Assert.Equal({strFileError}, Messages)
+            ' a file that cannot be set aside gives an error, and a later pass sets it aside
+            File.WriteAllLines(Path.Combine(strDigi, "e.d01"), {"trip,x"})
+            File.WriteAllText(Path.Combine(strDigi, "e.d01.bak"), "")
+            WaitFor(Function() Messages.Count = 2)
+            File.Delete(Path.Combine(strDigi, "e.d01.bak"))
+            WaitFor(Function() Not File.Exists(Path.Combine(strDigi, "e.d01")))
+            Assert.True(File.Exists(Path.Combine(strDigi, "e.d01.bak")))
+            ' a listed trip file that can no longer be read is left out, not shown with another's values
+            File.WriteAllText(CLS99999.dtsFileList.First(Function(f) File.ReadAllText(f).Contains("2号車")), "x")
+            File.WriteAllLines(Path.Combine(strDigi, "f.d01"), {"trip," & strThird})
+            WaitFor(Function() fncCars().EndsWith("00000203"))
+            Assert.Equal("00000201,00000201,00000203", fncCars())
+        End Using
+        Assert.StartsWith(MsgText("99999"), Messages(1))
+        Assert.Equal({strFileError, strFileError}, Messages.Skip(2))
+    End Sub
+
+    <Fact>
     Public Sub StartWithAutoOpensAutomaticReadingAndTakesItsSwitches()
         Dim frmAuto As Form = Nothing
         OnDialog("DigiV00109F", Sub(dlg)

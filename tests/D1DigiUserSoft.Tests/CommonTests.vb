@@ -65,8 +65,35 @@ Public Class CommonTests
             Answer(DialogResult.OK, DialogResult.No)
             RegisterAdmin(frm, "佐藤", "1234", "9999")
             Assert.Equal("", frm.TxtAdminName1.Text)
+            ' Yes to saving on closing the dialog: the mismatch's message, and the dialog stays open
+            OnDialog("Digiv00901F", Sub(dlg)
+                                        SetText(dlg, "TxtAdminName", "佐藤")
+                                        SetText(dlg, "TxtPass1", "1234")
+                                        SetText(dlg, "TxtPass2", "9999")
+                                        Answer(DialogResult.Yes, DialogResult.OK, DialogResult.No)
+                                        dlg.Close()
+                                        Assert.True(dlg.Visible)
+                                        dlg.Close()
+                                    End Sub)
+            Click(frm, "Cmd_Admin1")
+            Assert.Equal("", frm.TxtAdminName1.Text)
         End Using
-        Assert.Equal(MsgText("00027"), Messages(0))
+        Assert.Equal({"00027", "00001", "00001", "00027", "00001"}.Select(AddressOf MsgText), Messages)
+        Restart()
+        Assert.Equal("", CLS99999.grGeneral.StrAdminName1)
+    End Sub
+
+    <Fact>
+    Public Sub AdministratorsAreNotSavedWhileANameIsTooLong()
+        WriteIni("CompanyName=テスト運輸", "AdminName2=" & New String("長"c, 33))
+        Using frm As DigiV00900F = Shown(New DigiV00900F)
+            RegisterAdmin(frm, "佐藤", "1234", "1234")
+            Click(frm, "CmdSave")
+            Assert.True(Ctl(Of Button)(frm, "CmdSave").Enabled)
+            ' No to saving on closing
+            Answer(DialogResult.No)
+        End Using
+        Assert.Equal({MsgText("00012")}, Messages.Take(1))
         Restart()
         Assert.Equal("", CLS99999.grGeneral.StrAdminName1)
     End Sub

@@ -60,12 +60,17 @@ Public Class MenuTests
 
     <Fact>
     Public Sub CancelledSignInClosesTheMenu()
+        ' and the start goes no further: old trip folders stay
+        Dim strOld As String = Path.Combine(Root, "Data", "Public", "RecData", Today.AddDays(-400).ToString("yyyyMMdd"))
+        Directory.CreateDirectory(strOld)
         WriteIni("CompanyName=テスト運輸", "AdminName1=佐藤")
         OnDialog("DigiV00103F", Sub(dlg) Click(dlg, "CmdEnd"))
         Using frm As DigiV00100F = Shown(New DigiV00100F)
             Assert.False(frm.Visible)
         End Using
         Assert.Equal(0, CLS99999.gIntKanriNo)
+        Assert.True(Directory.Exists(strOld))
+        Assert.Empty(Messages)
     End Sub
 
     <Fact>

@@ -70,10 +70,18 @@ Public Class RegisterTests
             Answer(DialogResult.Cancel)
             frm.Close()
             Assert.True(frm.Visible)
+            ' Yes with a master file that cannot be written keeps the form open with the edits
+            Directory.CreateDirectory(CLS99999.grFileName.StrCrewMasterFile)
+            Answer(DialogResult.Yes)
+            frm.Close()
+            Assert.True(frm.Visible)
+            Directory.Delete(CLS99999.grFileName.StrCrewMasterFile)
             Answer(DialogResult.Yes)
             frm.Close()
         End Using
-        Assert.Equal({MsgText("00001"), MsgText("00001")}, Messages)
+        Assert.Equal({MsgText("00001"), MsgText("00001")}, Messages.Take(2))
+        Assert.StartsWith(MsgText("99999"), Messages(2))
+        Assert.Equal({MsgText("00001")}, Messages.Skip(3))
         Assert.Equal({"5" & vbTab & "山田太郎" & vbTab & "やまだ" & vbTab & "0" & vbTab & "第一営業所" & vbTab & "2"}, File.ReadAllLines(CLS99999.grFileName.StrCrewMasterFile))
     End Sub
 
