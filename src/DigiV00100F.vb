@@ -43,14 +43,10 @@ Public Class DigiV00100F
         Dim sEdaNo As String    '枝番
     End Structure
 
-    ''' <summary>
-    ''' tbNippoList, lRet and plRWNo are form-level fields. plRWNo is the reader number passed to
-    ''' DTSA_Open and DTSA_CardRead.
-    ''' </summary>
     Dim tbNippoList() As NIPPOLIST_TBL
     Dim bDllInit As Boolean
     Dim lRet As Long
-    Dim plRWNo As Integer
+    Dim plRWNo As Integer   ' the reader number passed to DTSA_Open and DTSA_CardRead
     Dim strCompNM() As String
     Declare Function PostMessageA Lib "user32.dll" _
         (ByVal hwd As Integer, _
@@ -203,7 +199,7 @@ Public Class DigiV00100F
         ' The card DLL is closed only if DTSA_Open succeeded at load.
         If bDllInit Then
             lRet = DigiV99999.DTSA_Close(Me.Handle.ToInt32)
-            If lRet <> 0 Then
+            If lRet <> OK Then
                 CLS99999.FncDLLErr(lRet)
             End If
         End If
@@ -236,14 +232,12 @@ Public Class DigiV00100F
     '*  返り値    :   なし
     '****************************************************************************************************
     Private Sub CmdCardRead_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdCardRead.Click
-        Dim intData As Integer
-        Dim sScoreList As Long
+        Dim lFileCount As Long
         Dim dtsFileName As System.Text.StringBuilder
         Dim dtsFilePath As System.Text.StringBuilder
         Try
-            intData = Me.Handle.ToInt32
             dtsFileName = New System.Text.StringBuilder(260)
-            sScoreList = 0
+            lFileCount = 0
 
             dtsFilePath = New System.Text.StringBuilder(260)
 
@@ -281,10 +275,10 @@ Public Class DigiV00100F
                     For i As Long = 1 To CLS99999.plSaveFileNum
                         lRet = DigiV99999.DTSA_GetCardReadSaveFilePath(i, dtsFilePath)
                         If lRet = OK Or lRet = 11 Then
-                            ' sScoreList counts the kept paths and is also the next free index.
-                            ReDim Preserve CLS99999.dtsFileList(sScoreList)
-                            CLS99999.dtsFileList(sScoreList) = dtsFilePath.ToString
-                            sScoreList = sScoreList + 1
+                            ' lFileCount counts the kept paths and is also the next free index.
+                            ReDim Preserve CLS99999.dtsFileList(lFileCount)
+                            CLS99999.dtsFileList(lFileCount) = dtsFilePath.ToString
+                            lFileCount = lFileCount + 1
                         End If
                     Next
 
@@ -463,11 +457,9 @@ Public Class DigiV00100F
     ''' only from the card initialization button after the user confirms.
     ''' </summary>
     Private Sub subCardInit()
-        Dim intData As Integer
         Dim strMsg As String = ""
 
         Try
-            intData = Me.Handle.ToInt32
             '初期化ダイアログを表示させる
             lblCardInitDialog.Visible = True
             Me.Refresh()
@@ -482,8 +474,7 @@ Public Class DigiV00100F
             '再描画を行う
             Me.Refresh()
 
-            ' The order of the cases matters. The listed codes are matched before the range check,
-            ' and SAMECARD and OTHERCARD count as success.
+            ' SAMECARD and OTHERCARD count as success.
             Select Case lRet
                 '初期化正常終了以外の時にメッセージ
                 Case OK, SAMECARD, OTHERCARD

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Trip search. It keeps the conditions of the last search, which DigiV00105F uses to search
-''' again after a daily report, and lists the trips found in DigiV00105F. Making one opens nothing.
+''' again after a daily report, and lists the trips found in DigiV00105F.
 ''' </summary>
 Public Class DigiV00102F
 

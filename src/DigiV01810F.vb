@@ -1,6 +1,5 @@
 ''' <summary>
-''' Data management for the exec modes other than 1. Nothing tells how it differs from
-''' DigiV01800F, so it is the same screen.
+''' Data management for the exec modes other than 1: the same screen as DigiV01800F.
 ''' </summary>
 Public Class DigiV01810F
     Inherits DigiV01800F

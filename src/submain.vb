@@ -431,11 +431,11 @@ Module submain
         End Function
 
         ''' <summary>
-        ''' The distance text: lngKyori in 0.01 km as km with one decimal. The callers pass mode 0,
+        ''' The distance text: dblKyori in 0.01 km as km with one decimal. The callers pass mode 0,
         ''' the only form in use.
         ''' </summary>
-        Public Shared Function FncChangeKyori(ByVal lngKyori As Double, ByVal intMode As Integer) As String
-            Return Format(lngKyori / 100, "0.0")
+        Public Shared Function FncChangeKyori(ByVal dblKyori As Double, ByVal intMode As Integer) As String
+            Return Format(dblKyori / 100, "0.0")
         End Function
 #End Region
 
