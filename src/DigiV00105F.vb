@@ -284,7 +284,7 @@ Public Class DigiV00105F
                 Call CLS99999.SubOtherMuteSet(Me.Name, 1, 2, msgAry, sECMD)
 
                 If RowCrew.Length <> 0 Then
-                    tbFlex(lngFCnt).sDriverNM = CLS99999.gdtBasic(lngFCnt).DriverName.ToString
+                    tbFlex(lngFCnt).sDriverNM = CLS99999.gdtBasic(lngFCnt).DriverName
                 Else
                     ' An unregistered driver is shown by code, padded to eight digits and wrapped
                     ' in msgAry(0) and msgAry(1), e.g. 123 becomes msgAry(0) & "00000123" &
@@ -297,7 +297,7 @@ Public Class DigiV00105F
                 RowCrew = CLS99999.gdtCar.Select("SyaryoNo = " & CLS99999.gdtBasic(lngFCnt).CarCode.ToString)
 
                 If RowCrew.Length <> 0 Then
-                    tbFlex(lngFCnt).sCarNM = CLS99999.gdtBasic(lngFCnt).CarName.ToString
+                    tbFlex(lngFCnt).sCarNM = CLS99999.gdtBasic(lngFCnt).CarName
                 Else
                     '車両未登録
                     tbFlex(lngFCnt).sCarNM = msgAry(0) & CLS99999.gdtBasic(lngFCnt).CarCode.ToString.PadLeft(8, "0"c) & msgAry(1)

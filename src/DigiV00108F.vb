@@ -167,25 +167,25 @@ Public Class DigiV00108F
         Dim lRet As Integer = 0
         Dim lngRowCount As Integer = 0
         Dim lngListIndex As Integer = 0
-        Dim StcNiooItem As DigiV99999.StcNippo()
+        Dim StcNippoItem As DigiV99999.StcNippo()
 
         Try
 
             ' 印刷選択行の情報を得る
-            ReDim StcNiooItem(0)
+            ReDim StcNippoItem(0)
             lngRowCount = FlxRunList.Rows.Count
             For lngListIndex = 0 To lngRowCount - 1
                 If FlxRunList.Rows(lngListIndex).Selected Then
                     '乗務員コード
-                    StcNiooItem(0).StrDriverCD = FlxRunList.GetData(lngListIndex, 1).ToString
+                    StcNippoItem(0).StrDriverCD = FlxRunList.GetData(lngListIndex, 1).ToString
                     '車輌コード
-                    StcNiooItem(0).StrCarCD = FlxRunList.GetData(lngListIndex, 3).ToString
+                    StcNippoItem(0).StrCarCD = FlxRunList.GetData(lngListIndex, 3).ToString
                     '開始日時
-                    StcNiooItem(0).DatTimeS = FlxRunList.GetData(lngListIndex, 4)
+                    StcNippoItem(0).DatTimeS = FlxRunList.GetData(lngListIndex, 4)
                     '終了日時
-                    StcNiooItem(0).DatTimeE = FlxRunList.GetData(lngListIndex, 5)
+                    StcNippoItem(0).DatTimeE = FlxRunList.GetData(lngListIndex, 5)
                     '枝番
-                    StcNiooItem(0).StrEdaNo = FlxRunList.GetData(lngListIndex, 9).ToString
+                    StcNippoItem(0).StrEdaNo = FlxRunList.GetData(lngListIndex, 9).ToString
                     ' The printing panel is shown and hidden around each print call.
                     Call showPanelMsgP(0)
 
@@ -193,9 +193,9 @@ Public Class DigiV00108F
                     ' being printed.
                     If FlxRunList.Rows.Selected.Count = 1 Then
                         '汎用印刷処理
-                        lRet = CLS99999.fncStartNippo(StcNiooItem, True, 3, 24)
+                        lRet = CLS99999.fncStartNippo(StcNippoItem, True, DigiV99999.PipeMode.Paper, 24)
                     Else
-                        lRet = CLS99999.fncStartNippo(StcNiooItem, False, 3, 24)
+                        lRet = CLS99999.fncStartNippo(StcNippoItem, False, DigiV99999.PipeMode.Paper, 24)
                     End If
                     Call showPanelMsgP(1)
                 End If
@@ -216,21 +216,21 @@ Public Class DigiV00108F
     '*******************************************************************************
     Private Sub TimSize_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimSize.Tick
         '-----------------------<<宣言部>>----------------------------------------------
-        Dim screen As Rectangle
+        Dim rctWork As Rectangle
         '-------------------------------------------------------------------------------
         Try
 
-            screen = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea
+            rctWork = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea
             ' The height is held between 738 and 768. A working area of 1040 gives 768, 700 gives
             ' 738, and 750 gives 750. The timer is enabled at design time, so this is reapplied on
             ' every tick.
-            If screen.Height > 768 Then
+            If rctWork.Height > 768 Then
                 Me.Height = 768
 
-            ElseIf screen.Height < 738 Then
+            ElseIf rctWork.Height < 738 Then
                 Me.Height = 738
             Else
-                Me.Height = screen.Height
+                Me.Height = rctWork.Height
             End If
 
         Catch ex As Exception

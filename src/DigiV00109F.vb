@@ -166,9 +166,9 @@ Public Class DigiV00109F
                     showPanelMsgP(0)
                     'データが複数の場合
                     If FlxRunList.Rows.Selected.Count = 1 Then
-                        lRet = CLS99999.fncStartNippo(stNippo, True, 3, 24)
+                        lRet = CLS99999.fncStartNippo(stNippo, True, DigiV99999.PipeMode.Paper, 24)
                     Else
-                        lRet = CLS99999.fncStartNippo(stNippo, False, 3, 24)
+                        lRet = CLS99999.fncStartNippo(stNippo, False, DigiV99999.PipeMode.Paper, 24)
                     End If
                     showPanelMsgP(1)
                     '----------------------------
@@ -211,7 +211,7 @@ Public Class DigiV00109F
 
         Dim stErrMsg As String = ""
         Dim iRet As Integer
-        Dim lRet As Long
+        Dim lSaveNo As Long
         Dim Dircurrent As String
         Dim sFileName As New System.Text.StringBuilder(260)
         Dim sFullPath As New System.Text.StringBuilder(260)
@@ -233,7 +233,7 @@ Public Class DigiV00109F
             If System.IO.Directory.Exists(CLS99999.grPathName.StrDigiFile) Then
 
                 ' The working directory captured at the start is put back here and again at the
-                ' end, so each tick ends in the directory it started in.
+                ' end, so a tick that completes ends in the directory it started in.
                 System.IO.Directory.SetCurrentDirectory(Dircurrent)
                 '01ファイルの有無を調べる
                 Dim files As String() = System.IO.Directory.GetFiles(CLS99999.grPathName.StrDigiFile, "*.d01", System.IO.SearchOption.TopDirectoryOnly)
@@ -257,8 +257,8 @@ Public Class DigiV00109F
                             ' The source file is deleted only after a good read, so each file is
                             ' read once.
                             System.IO.File.Delete(f)
-                            For lRet = 1 To CLS99999.plSaveFileNum
-                                iRet = DigiV99999.DTSA_GetCardReadSaveFilePath(lRet, sFullPath)
+                            For lSaveNo = 1 To CLS99999.plSaveFileNum
+                                iRet = DigiV99999.DTSA_GetCardReadSaveFilePath(lSaveNo, sFullPath)
                                 ' Both 0 and 11 count as a usable path for this save slot.
                                 If iRet = 0 Or iRet = 11 Then
                                     ' dtsFileList grows by one entry per path and lFileCount is
@@ -283,11 +283,11 @@ Public Class DigiV00109F
                                         ' that gives "005". A path shorter than seven characters
                                         ' throws and ends in the catch block.
                                         stNippo(0).StrEdaNo = sFullPath.ToString().Substring(sFullPath.Length - 7, 3)
-                                        CLS99999.fncStartNippo(stNippo, False, 3, 24)
+                                        CLS99999.fncStartNippo(stNippo, False, DigiV99999.PipeMode.Paper, 24)
                                         '2020/09/25 <--
                                     End If
                                 End If
-                            Next lRet
+                            Next lSaveNo
                             ' After the loop iRet holds only the last slot's result; 11 was accepted
                             ' inside the loop, so only another code is reported.
                             If iRet <> 0 And iRet <> 11 Then
