@@ -20,7 +20,8 @@ Public Class DigiV00700F
 
     ''' <summary>
     ''' strAdminNm and strAdminCd are parallel and always the same length. The last element is a
-    ''' spare empty slot, so loops stop at Length - 2, and Length &gt; 1 means at least one
+    ''' spare empty slot, so the loops over names stop at Length - 2 (AddAdminToGrid runs to
+    ''' Length - 1 but never reads the spare slot), and Length &gt; 1 means at least one
     ''' administrator is configured.
     ''' </summary>
     Private strAdminNm() As String '管理者名
@@ -37,8 +38,7 @@ Public Class DigiV00700F
         ' button both reach this prompt.
         If CmdSave.Enabled Then
             ret = CLS99999.FncReadErrMsg("00001", strErrorMessage)
-            ' 6, 2 and 7 are the Windows Yes, Cancel and No result values.
-            If ret = 6 Then '保存
+            If ret = vbYes Then '保存
                 ' A failed grid check cancels the close so the highlighted cell can be fixed.
                 If Not FncFlx_chk() Then
                     e.Cancel = True
@@ -48,11 +48,11 @@ Public Class DigiV00700F
                 If Not FncFlxToDataSet() OrElse Not CLS99999.FncMasterDataTableToText(CLS99999.grFileName.StrCrewMasterFile, strErrorMessage) Then
                     e.Cancel = True
                 End If
-            ElseIf ret = 2 Then '取消
-                ' Cancel keeps the form open with the edits intact. No (7) closes without writing.
+            ElseIf ret = vbCancel Then '取消
+                ' Cancel keeps the form open with the edits intact. No closes without writing.
                 e.Cancel = True
                 Exit Sub
-            ElseIf ret = 7 Then   '破棄
+            ElseIf ret = vbNo Then   '破棄
             End If
         End If
     End Sub
@@ -89,88 +89,88 @@ Public Class DigiV00700F
             ' and fills the slot before the last, so the last slot always stays empty. The code is
             ' the setting's number, not the position. With only names 2 and 5 set: strAdminNm =
             ' {name2, name5, Nothing} and strAdminCd = {"2", "5", Nothing}.
-            If CLS99999.grGeneral.StrAdminName1.ToString.Trim <> "" Then
+            If CLS99999.grGeneral.StrAdminName1.Trim <> "" Then
                 ReDim Preserve strAdminNm(strAdminNm.Length)
                 ReDim Preserve strAdminCd(strAdminCd.Length)
-                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName1.ToString.Trim
+                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName1.Trim
                 strAdminCd(strAdminCd.Length - 2) = "1"
             End If
 
 
-            If CLS99999.grGeneral.StrAdminName2.ToString.Trim <> "" Then
+            If CLS99999.grGeneral.StrAdminName2.Trim <> "" Then
                 ReDim Preserve strAdminNm(strAdminNm.Length)
                 ReDim Preserve strAdminCd(strAdminCd.Length)
-                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName2.ToString.Trim
+                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName2.Trim
                 strAdminCd(strAdminCd.Length - 2) = "2"
             End If
 
-            If CLS99999.grGeneral.StrAdminName3.ToString.Trim <> "" Then
+            If CLS99999.grGeneral.StrAdminName3.Trim <> "" Then
                 ReDim Preserve strAdminNm(strAdminNm.Length)
                 ReDim Preserve strAdminCd(strAdminCd.Length)
-                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName3.ToString.Trim
+                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName3.Trim
                 strAdminCd(strAdminCd.Length - 2) = "3"
             End If
 
-            If CLS99999.grGeneral.StrAdminName4.ToString.Trim <> "" Then
+            If CLS99999.grGeneral.StrAdminName4.Trim <> "" Then
                 ReDim Preserve strAdminNm(strAdminNm.Length)
                 ReDim Preserve strAdminCd(strAdminCd.Length)
-                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName4.ToString.Trim
+                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName4.Trim
                 strAdminCd(strAdminCd.Length - 2) = "4"
             End If
 
-            If CLS99999.grGeneral.StrAdminName5.ToString.Trim <> "" Then
+            If CLS99999.grGeneral.StrAdminName5.Trim <> "" Then
                 ReDim Preserve strAdminNm(strAdminNm.Length)
                 ReDim Preserve strAdminCd(strAdminCd.Length)
-                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName5.ToString.Trim
+                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName5.Trim
                 strAdminCd(strAdminCd.Length - 2) = "5"
             End If
 
-            If CLS99999.grGeneral.StrAdminName6.ToString.Trim <> "" Then
+            If CLS99999.grGeneral.StrAdminName6.Trim <> "" Then
                 ReDim Preserve strAdminNm(strAdminNm.Length)
                 ReDim Preserve strAdminCd(strAdminCd.Length)
-                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName6.ToString.Trim
+                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName6.Trim
                 strAdminCd(strAdminCd.Length - 2) = "6"
             End If
 
-            If CLS99999.grGeneral.StrAdminName7.ToString.Trim <> "" Then
+            If CLS99999.grGeneral.StrAdminName7.Trim <> "" Then
                 ReDim Preserve strAdminNm(strAdminNm.Length)
                 ReDim Preserve strAdminCd(strAdminCd.Length)
-                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName7.ToString.Trim
+                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName7.Trim
                 strAdminCd(strAdminCd.Length - 2) = "7"
             End If
 
-            If CLS99999.grGeneral.StrAdminName8.ToString.Trim <> "" Then
+            If CLS99999.grGeneral.StrAdminName8.Trim <> "" Then
                 ReDim Preserve strAdminNm(strAdminNm.Length)
                 ReDim Preserve strAdminCd(strAdminCd.Length)
-                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName8.ToString.Trim
+                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName8.Trim
                 strAdminCd(strAdminCd.Length - 2) = "8"
             End If
 
-            If CLS99999.grGeneral.StrAdminName9.ToString.Trim <> "" Then
+            If CLS99999.grGeneral.StrAdminName9.Trim <> "" Then
                 ReDim Preserve strAdminNm(strAdminNm.Length)
                 ReDim Preserve strAdminCd(strAdminCd.Length)
-                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName9.ToString.Trim
+                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName9.Trim
                 strAdminCd(strAdminCd.Length - 2) = "9"
             End If
 
-            If CLS99999.grGeneral.StrAdminName10.ToString.Trim <> "" Then
+            If CLS99999.grGeneral.StrAdminName10.Trim <> "" Then
                 ReDim Preserve strAdminNm(strAdminNm.Length)
                 ReDim Preserve strAdminCd(strAdminCd.Length)
-                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName10.ToString.Trim
+                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName10.Trim
                 strAdminCd(strAdminCd.Length - 2) = "10"
             End If
 
-            If CLS99999.grGeneral.StrAdminName11.ToString.Trim <> "" Then
+            If CLS99999.grGeneral.StrAdminName11.Trim <> "" Then
                 ReDim Preserve strAdminNm(strAdminNm.Length)
                 ReDim Preserve strAdminCd(strAdminCd.Length)
-                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName11.ToString.Trim
+                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName11.Trim
                 strAdminCd(strAdminCd.Length - 2) = "11"
             End If
 
-            If CLS99999.grGeneral.StrAdminName12.ToString.Trim <> "" Then
+            If CLS99999.grGeneral.StrAdminName12.Trim <> "" Then
                 ReDim Preserve strAdminNm(strAdminNm.Length)
                 ReDim Preserve strAdminCd(strAdminCd.Length)
-                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName12.ToString.Trim
+                strAdminNm(strAdminNm.Length - 2) = CLS99999.grGeneral.StrAdminName12.Trim
                 strAdminCd(strAdminCd.Length - 2) = "12"
             End If
 
@@ -186,22 +186,22 @@ Public Class DigiV00700F
                     Me.FlxCrew.Rows.Add()
                     ' Row 0 is the header, so grid row r corresponds to gdtCrew(r - 1), here and
                     ' in FncFlxToDataSet.
-                    Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 0, CType(CLS99999.gdtCrew(i).JyoumuinCd.ToString, String))
+                    Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 0, CLS99999.gdtCrew(i).JyoumuinCd.ToString)
 
-                    Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 1, CType(CLS99999.gdtCrew(i).JyoumuinNm.ToString, String))
-                    Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 2, CType(CLS99999.gdtCrew(i).JyoumuinNmH.ToString, String))
+                    Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 1, CLS99999.gdtCrew(i).JyoumuinNm)
+                    Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 2, CLS99999.gdtCrew(i).JyoumuinNmH)
                     ' An empty code becomes "0" because GetAdminGrid passes it through CDbl, which
                     ' cannot convert "".
-                    If CLS99999.gdtCrew(i).KanrisyaCd.ToString = "" Then
+                    If CLS99999.gdtCrew(i).KanrisyaCd = "" Then
                         strAdminCode = "0"
                     Else
-                        strAdminCode = CLS99999.gdtCrew(i).KanrisyaCd.ToString
+                        strAdminCode = CLS99999.gdtCrew(i).KanrisyaCd
                     End If
                     Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 3, GetAdminGrid(strAdminCode))
-                    Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 4, CType(CLS99999.gdtCrew(i).Syozoku.ToString, String))
+                    Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 4, CLS99999.gdtCrew(i).Syozoku)
                     ' Column 5 keeps the stored Kanrisya value. Only edited or newly added rows
                     ' get CLS99999.gIntKanriNo.
-                    Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 5, CLS99999.gdtCrew(i).Kanrisya.ToString)
+                    Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 5, CLS99999.gdtCrew(i).Kanrisya)
 
                 Next
                 ' The grid is sorted by code once, on load. Rows added later are appended at the
@@ -229,7 +229,7 @@ Public Class DigiV00700F
     Private Sub Meisai_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtBelongName.GotFocus, TxtCrewCode.GotFocus, TxtCrewName.GotFocus, TxtCrewNameKana.GotFocus
         Try
             ' Existing text is selected so that typing replaces it.
-            If sender.Text.Trim.ToString <> "" Then
+            If sender.Text.Trim <> "" Then
                 sender.SelectAll()
             End If
             ' The IME is on for the name and department fields and off for the crew code, so
@@ -251,8 +251,8 @@ Public Class DigiV00700F
         ' TxtBelongName is not in the Handles list.
         Try
             ' テキストが入力されていない場合追加ボタン=使用不可、入力されている場合は、=使用可
-            If Me.TxtCrewCode.Text.Trim.ToString = "" Or Me.TxtCrewName.Text.Trim.ToString = "" Or _
-                Me.TxtCrewNameKana.Text.Trim.ToString = "" Then
+            If Me.TxtCrewCode.Text.Trim = "" Or Me.TxtCrewName.Text.Trim = "" Or _
+                Me.TxtCrewNameKana.Text.Trim = "" Then
                 Me.CmdAdd.Enabled = False
             Else
                 Me.CmdAdd.Enabled = True
@@ -405,38 +405,38 @@ Public Class DigiV00700F
     Private Function FncIns_Chk() As Boolean
         Dim ret As Integer = 0
         Dim strMsgId1, strErrorMessage As String
-        Dim strDate As String = ""
-        Dim int1 As Integer
-        Dim int2 As Integer
+        Dim strValue As String = ""
+        Dim intRow As Integer
+        Dim intItem As Integer
 
         strErrorMessage = ""
         strMsgId1 = ""
-        int1 = 0
-        int2 = 0
+        intRow = 0
+        intItem = 0
         Try
             FncIns_Chk = False
             '******************************************************************************************************
             '   乗務員コード
             '******************************************************************************************************
-            For int2 = 1 To 5 Step 1
+            For intItem = 1 To 5 Step 1
                 ' Only the crew code gets the number checks. The other fields go straight to
                 ' FncTextChk, and the first failure shows a message, focuses the field and returns
                 ' False.
-                If int2 = 1 Then '乗務員コード()  
+                If intItem = 1 Then '乗務員コード()  
                     ' 数値判定
-                    If IsNumeric(Me.TxtCrewCode.Text.Trim.ToString) = False Then
+                    If IsNumeric(Me.TxtCrewCode.Text.Trim) = False Then
                         CLS99999.FncReadErrMsg("00018", strErrorMessage)
                         Me.TxtCrewCode.Focus()
                         Exit Function
-                    ElseIf (InStr(Me.TxtCrewCode.Text.Trim.ToString, "+") <> 0) Or (InStr(Me.TxtCrewCode.Text.Trim.ToString, "-") <> 0) Or _
-                            (InStr(Me.TxtCrewCode.Text.Trim.ToString, ".") <> 0) Then
+                    ElseIf (InStr(Me.TxtCrewCode.Text.Trim, "+") <> 0) Or (InStr(Me.TxtCrewCode.Text.Trim, "-") <> 0) Or _
+                            (InStr(Me.TxtCrewCode.Text.Trim, ".") <> 0) Then
                         ' IsNumeric accepts a sign or a decimal point, so those characters are
                         ' rejected separately.
                         CLS99999.FncReadErrMsg("00018", strErrorMessage)
                         Me.TxtCrewCode.Focus()
                         Exit Function
                         ' 0判定
-                    ElseIf Me.TxtCrewCode.Text.Trim.ToString = 0 Then
+                    ElseIf Me.TxtCrewCode.Text.Trim = 0 Then
                         CLS99999.FncReadErrMsg("00023", strErrorMessage)
                         Me.TxtCrewCode.Focus()
                         Exit Function
@@ -450,33 +450,33 @@ Public Class DigiV00700F
 
                 ' Case 4 is absent because the administrator comes from the combo and is not
                 ' checked. ret still holds the 0 from case 3, so nothing happens for it.
-                Select Case int2
+                Select Case intItem
                     Case 1
-                        strDate = Me.TxtCrewCode.Text.Trim.ToString '乗務員コード(数字)
-                        ret = CLS99999.FncTextChk(strDate, False, 8, 1, strErrorMessage) '数値判定
+                        strValue = Me.TxtCrewCode.Text.Trim '乗務員コード(数字)
+                        ret = CLS99999.FncTextChk(strValue, False, 8, 1, strErrorMessage) '数値判定
                     Case 2
-                        strDate = Me.TxtCrewName.Text.Trim.ToString  '乗務員名(全角)
-                        ret = CLS99999.FncTextChk(strDate, False, 16, 0, strErrorMessage) '桁数判定
+                        strValue = Me.TxtCrewName.Text.Trim  '乗務員名(全角)
+                        ret = CLS99999.FncTextChk(strValue, False, 16, 0, strErrorMessage) '桁数判定
                     Case 3
-                        strDate = Me.TxtCrewNameKana.Text.Trim.ToString '乗務員カナ
-                        ret = CLS99999.FncTextChk(strDate, False, 32, 0, strErrorMessage) '桁数判定
+                        strValue = Me.TxtCrewNameKana.Text.Trim '乗務員カナ
+                        ret = CLS99999.FncTextChk(strValue, False, 32, 0, strErrorMessage) '桁数判定
                     Case 5
-                        strDate = Me.TxtBelongName.Text.Trim.ToString '所属
+                        strValue = Me.TxtBelongName.Text.Trim '所属
                         ' Only the department passes True. It is also the only text field CmdAdd
                         ' does not require to be filled.
-                        ret = CLS99999.FncTextChk(strDate, True, 32, 0, strErrorMessage) '桁数判定
+                        ret = CLS99999.FncTextChk(strValue, True, 32, 0, strErrorMessage) '桁数判定
                 End Select
                 'OKの場合
                 If ret = 0 Then
-                    Select Case int2
+                    Select Case intItem
                         Case 1
-                            Me.TxtCrewCode.Text = strDate.ToString
+                            Me.TxtCrewCode.Text = strValue
                         Case 2
-                            Me.TxtCrewName.Text = strDate.ToString
+                            Me.TxtCrewName.Text = strValue
                         Case 3
-                            Me.TxtCrewNameKana.Text = strDate.ToString
+                            Me.TxtCrewNameKana.Text = strValue
                         Case 5
-                            Me.TxtBelongName.Text = strDate.ToString
+                            Me.TxtBelongName.Text = strValue
                     End Select
                 Else
                     Select Case ret
@@ -491,7 +491,7 @@ Public Class DigiV00700F
                     End Select
                     CLS99999.FncReadErrMsg(strMsgId1, strErrorMessage)
                     'NGの場合は該当項目にフォーカスをセットして次の処理へ移行
-                    Select Case int2
+                    Select Case intItem
                         Case 1
                             Me.TxtCrewCode.Focus()
                         Case 2
@@ -515,10 +515,10 @@ Public Class DigiV00700F
             '******************************************************************************************************
             '   機能： 　キー重複チェック
             '******************************************************************************************************
-            For int1 = 1 To Me.FlxCrew.Rows.Count - 1 Step 1
+            For intRow = 1 To Me.FlxCrew.Rows.Count - 1 Step 1
                 ' This is a text comparison against the normalized code, so "7" matches a grid
                 ' code "7" but not "007".
-                If Me.TxtCrewCode.Text.Trim.ToString = Me.FlxCrew.GetData(int1, 0).ToString.Trim Then
+                If Me.TxtCrewCode.Text.Trim = Me.FlxCrew.GetData(intRow, 0).ToString.Trim Then
                     CLS99999.FncReadErrMsg("00008", strErrorMessage)
                     Me.TxtCrewCode.Focus()
                     Exit Function
@@ -542,46 +542,46 @@ Public Class DigiV00700F
     Private Function FncFlx_chk() As Boolean
         Dim ret As Integer = 0
         Dim strMsgId1, strErrorMessage As String
-        Dim strDate As String = ""
-        Dim int1 As Integer
-        Dim int2 As Integer
+        Dim strValue As String = ""
+        Dim intRow As Integer
+        Dim intCol As Integer
 
         strErrorMessage = ""
         strMsgId1 = ""
-        int1 = 0
-        int2 = 0
+        intRow = 0
+        intCol = 0
         Try
             FncFlx_chk = False
             '******************************************************************************************************
             '   チェックロジック
             '******************************************************************************************************
-            For int1 = 1 To Me.FlxCrew.Rows.Count - 1 Step 1
+            For intRow = 1 To Me.FlxCrew.Rows.Count - 1 Step 1
                 ' Column 0 (the crew code) and column 5 are not checked here. Codes are validated
                 ' only in FncIns_Chk when a row is added.
-                For int2 = 1 To 4 Step 1
+                For intCol = 1 To 4 Step 1
                     '******************************************************************************************************
                     '   前後のスペース除去
                     '******************************************************************************************************
-                    strDate = Me.FlxCrew.GetData(int1, int2).Trim.ToString
+                    strValue = Me.FlxCrew.GetData(intRow, intCol).Trim.ToString
 
                     ' Column 3 has no case here, so ret keeps the column 2 result. That result is
                     ' always 0, or the loop would already have exited. The trimmed administrator
                     ' name is therefore written back, which turns the blank combo choice " " into
                     ' "". GetAdminCd then maps that "" to "0".
-                    Select Case int2
+                    Select Case intCol
                         Case 1  '乗務員名(全角)
-                            ret = CLS99999.FncTextChk(strDate, False, 16, 0, strErrorMessage) '桁数判定
+                            ret = CLS99999.FncTextChk(strValue, False, 16, 0, strErrorMessage) '桁数判定
                         Case 2  '乗務員カナ
-                            ret = CLS99999.FncTextChk(strDate, False, 32, 0, strErrorMessage) '桁数判定
+                            ret = CLS99999.FncTextChk(strValue, False, 32, 0, strErrorMessage) '桁数判定
                         Case 4  '所属
-                            ret = CLS99999.FncTextChk(strDate, True, 32, 0, strErrorMessage) '桁数判定
+                            ret = CLS99999.FncTextChk(strValue, True, 32, 0, strErrorMessage) '桁数判定
                     End Select
 
                     'OKの場合
                     If ret = 0 Then
                         ' Trimmed values are written back to the grid. Both save paths call this
                         ' before FncFlxToDataSet, so the saved text is trimmed.
-                        Me.FlxCrew.SetData(int1, int2, CType(strDate, String))
+                        Me.FlxCrew.SetData(intRow, intCol, strValue)
                     Else
                         Select Case ret
                             Case -1
@@ -595,8 +595,8 @@ Public Class DigiV00700F
                         End Select
                         CLS99999.FncReadErrMsg(strMsgId1, strErrorMessage)
                         'NGの場合は該当項目にフォーカスをセットして処理終了
-                        Me.FlxCrew.Row = int1
-                        Me.FlxCrew.Col = int2
+                        Me.FlxCrew.Row = intRow
+                        Me.FlxCrew.Col = intCol
                         Me.FlxCrew.Select()
                         Exit Function
                     End If
@@ -698,13 +698,13 @@ Public Class DigiV00700F
             Me.FlxCrew.Rows.Add()
 
             ' The new row goes to the bottom of the grid, unsorted.
-            Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 0, CType(Me.TxtCrewCode.Text.Trim.ToString, String))
-            Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 1, CType(Me.TxtCrewName.Text.Trim.ToString, String))
-            Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 2, CType(Me.TxtCrewNameKana.Text.Trim.ToString, String))
+            Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 0, Me.TxtCrewCode.Text.Trim)
+            Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 1, Me.TxtCrewName.Text.Trim)
+            Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 2, Me.TxtCrewNameKana.Text.Trim)
             ' The combo index is turned into the name shown in the grid; GetAdminCd turns it back
             ' into a code on save.
             Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 3, AddAdminToGrid(Me.cmbAdmin.SelectedIndex))
-            Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 4, CType(Me.TxtBelongName.Text.Trim.ToString, String))
+            Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 4, Me.TxtBelongName.Text.Trim)
             ' A new row's column 5 gets CLS99999.gIntKanriNo, the same as a grid edit.
             Me.FlxCrew.SetData(Me.FlxCrew.Rows.Count - 1, 5, CLS99999.gIntKanriNo)
 
@@ -758,7 +758,7 @@ Public Class DigiV00700F
                 '******************************************************************************************************
                 '   メッセージ「選択した乗務員データを削除します。よろしいですか？」（00006）表示
                 '******************************************************************************************************
-                If CLS99999.FncReadErrMsg("00006", strErrorMessage) = 6 Then
+                If CLS99999.FncReadErrMsg("00006", strErrorMessage) = vbYes Then
                     '******************************************************************************************************
                     '   カーソルのある行の乗務員データを削除
                     '******************************************************************************************************

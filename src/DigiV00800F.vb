@@ -265,20 +265,20 @@ Ending:
 
             If Trim(numberString) = "" Then
                 result = ""
-                GoTo End_Renamed
+                GoTo Finish
             End If
 
             '数値以外は除く -40 以下か判断
 
             If Convert.ToDouble(numberString) < -40 Then
                 result = ""
-                GoTo End_Renamed
+                GoTo Finish
             ElseIf Convert.ToDouble(numberString) > maxNumber Then
                 result = Convert.ToString(maxNumber)
-                GoTo End_Renamed
+                GoTo Finish
             ElseIf Convert.ToDouble(numberString) < minNumber Then
                 result = Convert.ToString(minNumber)
-                GoTo End_Renamed
+                GoTo Finish
             End If
         Catch ex As Exception
             Call CLS99999.FncRebootErrMsg( _
@@ -287,7 +287,7 @@ Ending:
                          "")
 
         End Try
-End_Renamed:
+Finish:
         Return result
     End Function
 
@@ -317,20 +317,20 @@ End_Renamed:
 
             If Convert.ToDouble(numberString) < -40 Then
                 result = ""
-                GoTo End_Renamed
+                GoTo Finish
             End If
 
             If Convert.ToDouble(numberString) = 0 Then
                 ' Zero is matched before the 0..1 test so that it still prints as "0.0".
                 result = "0.0"
-                GoTo End_Renamed
+                GoTo Finish
             End If
 
             '小数点隔離文字が「.」の時
             If Convert.ToDouble(numberString) > 0 And Convert.ToDouble(numberString) < 1 Then
                 result = Convert.ToString(Convert.ToDouble(numberString))
             Else
-                result = Convert.ToString(Format(Convert.ToDouble(numberString), "######0.0"))
+                result = Format(Convert.ToDouble(numberString), "######0.0")
             End If
 
         Catch ex As Exception
@@ -340,7 +340,7 @@ End_Renamed:
                        "")
 
         End Try
-End_Renamed:
+Finish:
         Return result
     End Function
 
@@ -434,14 +434,14 @@ End_Renamed:
         ' Sets up two columns: car number (column 0, up to 8 characters) and car name (column 1,
         ' up to 32 characters). The caption array must hold at least two entries, since indexes 0
         ' and 1 are read below.
-        Dim columnCaption As String = ""
+        Dim strMSG As String = ""
         Dim cnt As Integer
 
         'カラムキャプション設定用配列
         Dim FlxCar_ColumnHead() As String
 
         'カラムキャプション設定文字列作成処理
-        Call CLS99999.SubOtherMuteSet(Me.Name, 1, 50, FlxCar_ColumnHead, columnCaption)
+        Call CLS99999.SubOtherMuteSet(Me.Name, 1, 50, FlxCar_ColumnHead, strMSG)
         Try
 
             '車両情報カラム情報設定
@@ -527,23 +527,23 @@ End_Renamed:
                 Select Case cnt
                     Case 1
                         '車両番号
-                        If Not IsNumeric(TxtCarID.Text.Trim.ToString) Then
+                        If Not IsNumeric(TxtCarID.Text.Trim) Then
                             Call CLS99999.FncReadErrMsg("00018", strMSG)
                             TxtCarID.Focus()
                             Exit Function
                         End If
 
                         '文字チェック
-                        If Not (InStr(TxtCarID.Text.Trim.ToString, "+") = 0) _
-                                Or Not (InStr(TxtCarID.Text.Trim.ToString, "-") = 0) _
-                                        Or Not (InStr(TxtCarID.Text.Trim.ToString, ".") = 0) Then
+                        If Not (InStr(TxtCarID.Text.Trim, "+") = 0) _
+                                Or Not (InStr(TxtCarID.Text.Trim, "-") = 0) _
+                                        Or Not (InStr(TxtCarID.Text.Trim, ".") = 0) Then
                             Call CLS99999.FncReadErrMsg("00018", strMSG)
                             TxtCarID.Focus()
                             Exit Function
                         End If
 
                         ''下限のゼロチェック
-                        If CDbl(TxtCarID.Text.Trim.ToString) = 0 Then
+                        If CDbl(TxtCarID.Text.Trim) = 0 Then
                             Call CLS99999.FncReadErrMsg("00023", strMSG)
                             TxtCarID.Focus()
                             Exit Function
@@ -578,12 +578,12 @@ End_Renamed:
 
                 Select Case cnt
                     Case 1
-                        strBuff = TxtCarID.Text.Trim.ToString
+                        strBuff = TxtCarID.Text.Trim
                         ' The car number is limited to 8 characters here, matching
                         ' TxtCarID.MaxLength and the grid editor's limit.
                         iRtnCode = CLS99999.FncTextChk(strBuff, False, 8, 1, strMSG)
                     Case 2
-                        strBuff = TxtCarName.Text.Trim.ToString
+                        strBuff = TxtCarName.Text.Trim
                         iRtnCode = CLS99999.FncTextChk(strBuff, False, 32, 0, strMSG)
                 End Select
 
@@ -591,9 +591,9 @@ End_Renamed:
                     '初期でtexboxに表示する
                     Select Case cnt
                         Case 1
-                            TxtCarID.Text = strBuff.ToString
+                            TxtCarID.Text = strBuff
                         Case 2
-                            TxtCarName.Text = strBuff.ToString
+                            TxtCarName.Text = strBuff
 
                     End Select
                 Else
@@ -632,7 +632,7 @@ End_Renamed:
             For i = 1 To FlxCar.Rows.Count - 1
                 ' Runs after leading zeros are stripped, so "012" is caught as a duplicate of an
                 ' existing "12". An exact match on any data row rejects the add.
-                If Trim(TxtCarID.Text.Trim.ToString) = Trim(FlxCar.GetData(i, 0).ToString().Trim().ToString) Then
+                If TxtCarID.Text.Trim = FlxCar.GetData(i, 0).ToString().Trim() Then
                     Call CLS99999.FncReadErrMsg("00008", strMSG)
                     TxtCarID.Focus()
                     Exit Function
@@ -717,10 +717,8 @@ End_Renamed:
         Dim strbuff1 As String
         Dim strErrcd As String
         Dim strMSG As String
-        Dim strMSG2 As String
         Dim strCaption_G As String
         Dim strCaption_F As String
-        Dim cnt As Integer
 
         Dim FlxCar_ColumnHead() As String
 
@@ -749,7 +747,7 @@ End_Renamed:
             For i = 1 To FlxCar.Rows.Count - 1
                 For j = 0 To 1
 
-                    strBuff = System.Convert.ToString(FlxCar.GetData(i, j)).Trim().ToString()
+                    strBuff = System.Convert.ToString(FlxCar.GetData(i, j)).Trim()
 
                     Select Case j
                         Case 0
@@ -760,7 +758,7 @@ End_Renamed:
 
                     If iRtnCode = 0 Then
                         '初期でグリッドに表示する
-                        FlxCar.SetData(i, j, strBuff.ToString)
+                        FlxCar.SetData(i, j, strBuff)
                     Else
                         Select Case iRtnCode
                             Case -1
@@ -1050,7 +1048,7 @@ End_Renamed:
         Try
             ' sender is late-bound, so this works for both text boxes. Existing text is selected
             ' so that typing replaces it.
-            If (Not sender.Text.Trim().ToString() = "") Then
+            If (Not sender.Text.Trim() = "") Then
                 sender.SelectAll()
             End If
 
@@ -1094,7 +1092,7 @@ End_Renamed:
         Try
 
             '実行ボタン：追加ボタン
-            If (TxtCarID.Text.Trim.ToString <> "" And TxtCarName.Text.Trim.ToString <> "") Then
+            If (TxtCarID.Text.Trim <> "" And TxtCarName.Text.Trim <> "") Then
                 '必須テキストボックスに入力がある場合、実行ボタンを使えるようにする
                 Me.CmdAdd.Enabled = True
             Else
@@ -1215,7 +1213,6 @@ End_Renamed:
     Private Sub CmdDelete_Click(ByVal sender As Object, _
                         ByVal e As System.EventArgs) Handles CmdDelete.Click
         Dim strMSG As String = ""
-        Dim slnselect As Integer
 
         Try
 
@@ -1224,8 +1221,7 @@ End_Renamed:
             ' Row 0 is the caption row, and -1 means no selection, so only data rows can be
             ' deleted.
             If FlxCar.Row >= 1 Then
-                slnselect = CLS99999.FncReadErrMsg("00006", strMSG)
-                Select Case slnselect
+                Select Case CLS99999.FncReadErrMsg("00006", strMSG)
                     Case vbYes
                         'グリッドの行を削除
                         Call FlxCar.Rows.Remove(FlxCar.Row)
@@ -1280,8 +1276,8 @@ End_Renamed:
                 FlxCar.Rows.Add()
                 ' The new row goes at the end unsorted; the list is only sorted again on the next
                 ' load.
-                FlxCar.SetData(FlxCar.Rows.Count - 1, 0, TxtCarID.Text.Trim.ToString)
-                FlxCar.SetData(FlxCar.Rows.Count - 1, 1, TxtCarName.Text.Trim.ToString)
+                FlxCar.SetData(FlxCar.Rows.Count - 1, 0, TxtCarID.Text.Trim)
+                FlxCar.SetData(FlxCar.Rows.Count - 1, 1, TxtCarName.Text.Trim)
 
                 '追加後、追加に使ったコントロールのデータを初期化する
                 TxtCarID.Text = ""
