@@ -134,7 +134,7 @@ Public Class DigiV00900F
             ' The name boxes are read-only and outside the tab order. Focus reaches them by a
             ' click or by the Focus calls in FncIns_Chk, and selecting the whole name then marks
             ' the entry. A blank box gets no selection.
-            If sender.Text.Trim.ToString <> "" Then
+            If sender.Text.Trim <> "" Then
                 sender.SelectAll()
             End If
 
@@ -549,16 +549,15 @@ Public Class DigiV00900F
     '****************************************************************
     Private Function FncIns_Chk() As Boolean
 
-        Dim intTextLen As Integer = 0       '入力文字数
+        Dim intChkRet As Integer = 0        '入力文字数
         Dim strValue As String = ""         '入力値チェック
         Dim strMsg As String = ""           '出力メッセージ
         Dim strMsgCd As String = ""         'MsgCD
         Dim i As Integer = 0                'カウント
 
-        ' Both arrays have 13 elements, 0 to 12. Index 0 is left Nothing so that array index and
+        ' The array has 13 elements, 0 to 12. Index 0 is left Nothing so that array index and
         ' slot number match.
         Dim Instxt(12) As System.Windows.Forms.TextBox
-        Dim Metertxt(12) As System.Windows.Forms.TextBox
 
         Dim flgOutput As Integer = 0        '出力フラグ
         Dim cnt As Integer = 0              'カウント
@@ -584,21 +583,21 @@ Public Class DigiV00900F
 
             ' The loop stops at the first slot whose name fails FncTextChk; 32 matches the text
             ' box MaxLength. After Exit For, i still holds that slot, and the message choice and
-            ' Focus below depend on it. If every slot passes, intTextLen is 0 and i ends at 13,
+            ' Focus below depend on it. If every slot passes, intChkRet is 0 and i ends at 13,
             ' which is not used.
             For i = 1 To 12 Step 1
                 flgOutput = 0
-                strValue = Instxt(i).Text.Trim.ToString
-                intTextLen = submain.CLS99999.FncTextChk(strValue, True, 32, 0, strMsg)
+                strValue = Instxt(i).Text.Trim
+                intChkRet = submain.CLS99999.FncTextChk(strValue, True, 32, 0, strMsg)
 
-                If (intTextLen <> 0) Then
+                If (intChkRet <> 0) Then
                     Exit For
                 End If
 
             Next
 
-            If (intTextLen <> 0) Then
-                Select Case intTextLen
+            If (intChkRet <> 0) Then
+                Select Case intChkRet
                     Case -1       '必須エラー
                         strMsgCd = "00009"
                     Case -2       'スペースエラー
@@ -654,7 +653,6 @@ Public Class DigiV00900F
             ' boxes themselves stay on the form.
             For i = 0 To 12 Step 1
                 Instxt(i) = Nothing
-                Metertxt(i) = Nothing
             Next i
 
         End Try

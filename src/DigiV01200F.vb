@@ -2,10 +2,8 @@ Option Strict Off
 Option Explicit On 
 
 Imports VB = Microsoft.VisualBasic
-Imports C1.Win.C1Chart
-Imports C1.Win.C1FlexGrid
 Public Class DigiV01200F
-    Public TempString As String = ""
+    Public LoadedCompanyName As String = ""
 
     Private Sub DigiV01200F_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim lr_gMsg As String = ""
@@ -45,7 +43,7 @@ Public Class DigiV01200F
 
                         Call Sub_updataIni("General")
 
-                        If Trim(TempString = "") Then
+                        If LoadedCompanyName = "" Then
                             End
                         End If
 
@@ -66,8 +64,8 @@ Public Class DigiV01200F
         Try
             Dim lr_gMsg As String = ""
             TxtCompany.Select()
-            ' When this returns False, TempString stays empty, so the form acts as if no company
-            ' name were stored.
+            ' When this returns False, LoadedCompanyName stays empty, so the form acts as if no
+            ' company name were stored.
             If CLS99999.FncFormCtlMuteSet(Me, lr_gMsg) = True Then '使用する ｺﾝﾄﾛｰﾙを切替る
             Else
                 Call sub_frmload()
@@ -76,7 +74,7 @@ Public Class DigiV01200F
 
             ' An empty value means no company name was stored. It decides whether registration
             ' closes the form and whether CmdEnd is relabelled.
-            TempString = CLS99999.grGeneral.StrCompanyName
+            LoadedCompanyName = CLS99999.grGeneral.StrCompanyName
 
             Call sub_frmload()
 
@@ -100,7 +98,7 @@ Public Class DigiV01200F
             LblTitle_Company.Font = New System.Drawing.Font(LblTitle_Company.Font.Name, LblTitle_Company.Font.Size, System.Drawing.FontStyle.Bold)
             CmdEnd.Font = New System.Drawing.Font(CmdEnd.Font.Name, CmdEnd.Font.Size, System.Drawing.FontStyle.Bold)
             CmdRegist.Font = New System.Drawing.Font(CmdRegist.Font.Name, CmdRegist.Font.Size, System.Drawing.FontStyle.Bold)
-            If Trim(TempString) <> "" Then
+            If Trim(LoadedCompanyName) <> "" Then
                 ' Expects SubOtherMuteSet to have filled at least three entries.
                 CmdEnd.Text = ar_gMsg(2)
             End If
@@ -124,37 +122,37 @@ Public Class DigiV01200F
     ''' company check passes False and the branch check passes True as second argument.
     ''' </summary>
     Private Function Fnc_textChack() As Boolean
-        Dim retVar As Boolean : retVar = Nothing
+        Dim retVar As Boolean
         Dim LP_ChkTxt As String = ""
-        Dim intChack As Integer = 0
-        Dim LP_Sql As String = ""
+        Dim intChkRet As Integer = 0
+        Dim strMsg As String = ""
         Dim LP_MsgNo As String = ""
-        Dim rtnVal As Integer = 0
+        Dim intCnt As Integer = 0
         Try
             ' Stays False if an exception is caught, so the caller treats it as a failed check.
             retVar = False
 
-            For rtnVal = 1 To 2
-                Select Case rtnVal
+            For intCnt = 1 To 2
+                Select Case intCnt
                     Case 1 '会社名
-                        LP_ChkTxt = TxtCompany.Text.Trim.ToString
-                        intChack = CLS99999.FncTextChk(LP_ChkTxt, False, 32, 0, LP_Sql)
+                        LP_ChkTxt = TxtCompany.Text.Trim
+                        intChkRet = CLS99999.FncTextChk(LP_ChkTxt, False, 32, 0, strMsg)
                     Case 2 '支店名           
-                        LP_ChkTxt = TxtBranch.Text.Trim.ToString
-                        intChack = CLS99999.FncTextChk(LP_ChkTxt, True, 32, 0, LP_Sql)
+                        LP_ChkTxt = TxtBranch.Text.Trim
+                        intChkRet = CLS99999.FncTextChk(LP_ChkTxt, True, 32, 0, strMsg)
                 End Select
 
 
                 ' Zero means the entry passed, and the trimmed text is written back into its box.
-                If intChack = 0 Then
-                    Select Case rtnVal
+                If intChkRet = 0 Then
+                    Select Case intCnt
                         Case 1 '会社名
-                            TxtCompany.Text = LP_ChkTxt.ToString
+                            TxtCompany.Text = LP_ChkTxt
                         Case 2 '支店名           
-                            TxtBranch.Text = LP_ChkTxt.ToString
+                            TxtBranch.Text = LP_ChkTxt
                     End Select
                 Else
-                    Select Case intChack
+                    Select Case intChkRet
                         Case -1     'Null(ADD 2010/04/01)
                             LP_MsgNo = "00009"
                         Case -2     '指定バイト数を超える(ADD 2010/04/01)
@@ -164,8 +162,8 @@ Public Class DigiV01200F
                         Case -4 '禁則文字チェック
                             LP_MsgNo = "00020"
                     End Select
-                    Call CLS99999.FncReadErrMsg(LP_MsgNo, LP_Sql)
-                    Select Case rtnVal
+                    Call CLS99999.FncReadErrMsg(LP_MsgNo, strMsg)
+                    Select Case intCnt
                         Case 1 '会社名
                             TxtCompany.Focus()
                         Case 2 '支店名           
@@ -228,7 +226,7 @@ Public Class DigiV01200F
     Private Sub Meisai_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtBranch.GotFocus, TxtCompany.GotFocus
         Try
 
-            If sender.Text.Trim.ToString <> "" Then
+            If sender.Text.Trim <> "" Then
                 sender.SelectAll()
             End If
             Select Case sender.name
@@ -268,7 +266,7 @@ Public Class DigiV01200F
 
             ' When no company name was stored at load, the form closes after the first
             ' registration.
-            If Trim(TempString) = "" Then
+            If Trim(LoadedCompanyName) = "" Then
                 Me.Close()
             End If
             If CLS99999.FncIniRead(lr_gMsg) = False Then End

@@ -8,8 +8,7 @@ Public Class Digiv00901F
             If Trim(TxtAdminName.Text) <> "" Then
                 If CmdSave.Enabled = True Then  '設定がされていない
 
-                    Dim mMsgBoxRetv As Integer = CLS99999.FncReadErrMsg("00001", StrErrCode)
-                    Select Case mMsgBoxRetv
+                    Select Case CLS99999.FncReadErrMsg("00001", StrErrCode)
                         Case MsgBoxResult.Cancel : e.Cancel = True : Exit Sub
                         Case MsgBoxResult.Yes
                             If Fnc_textChack() = False Then
@@ -231,7 +230,6 @@ Public Class Digiv00901F
             End If
             TxtAdminName.Text = TxtAdminName.Text.Trim
             Dim StrErrCode As String = ""
-            Dim mMsgBoxRetv As Integer
             If TxtPass1.Text = TxtPass2.Text Then
 
                 Select Case Me.DigiV00900F.AdminNameFlag
@@ -371,7 +369,7 @@ Public Class Digiv00901F
                 CmdSave.Enabled = False
 
             Else
-                mMsgBoxRetv = CLS99999.FncReadErrMsg("00027", StrErrCode)
+                Call CLS99999.FncReadErrMsg("00027", StrErrCode)
                 TxtPass1.Text = ""
                 TxtPass2.Text = ""
                 TxtPass1.Focus()
@@ -402,7 +400,7 @@ Public Class Digiv00901F
 #Region "テキストゴットフォーカス 入力文字数を確認 フォーカスが当たったら日本語入力をオンにする"
     Private Sub Meisai_GotFocus(ByVal sender As Object, ByVal eventArgs As System.EventArgs) Handles TxtAdminName.GotFocus, TxtPass1.GotFocus, TxtPass2.GotFocus
         Try
-            If sender.Text.Trim.ToString <> "" Then
+            If sender.Text.Trim <> "" Then
                 sender.SelectAll()
             End If
 
@@ -430,7 +428,7 @@ Public Class Digiv00901F
 #Region "テキスト入力チェック"
     Private Function Fnc_textChack() As Boolean
         Fnc_textChack = False
-        Dim StrErrNumber As Integer = 0
+        Dim intErrNumber As Integer = 0
         Dim StrTxtVal As String = ""
         Dim StrGetErr As String = ""
         Dim StrGetErrCode As String = ""
@@ -439,17 +437,17 @@ Public Class Digiv00901F
             For intCnt = 1 To 3
                 Select Case intCnt
                     Case 1                      '管理者名
-                        StrTxtVal = TxtAdminName.Text.Trim.ToString
-                        StrErrNumber = CLS99999.FncTextChk(StrTxtVal, False, 32, 0, StrGetErr)
+                        StrTxtVal = TxtAdminName.Text.Trim
+                        intErrNumber = CLS99999.FncTextChk(StrTxtVal, False, 32, 0, StrGetErr)
                     Case 2
-                        StrTxtVal = TxtPass1.Text.Trim.ToString
-                        StrErrNumber = CLS99999.FncTextChk(StrTxtVal, True, 32, 1, StrGetErr)
+                        StrTxtVal = TxtPass1.Text.Trim
+                        intErrNumber = CLS99999.FncTextChk(StrTxtVal, True, 32, 1, StrGetErr)
                     Case 3
-                        StrTxtVal = TxtPass2.Text.Trim.ToString
-                        StrErrNumber = CLS99999.FncTextChk(StrTxtVal, True, 32, 1, StrGetErr)
+                        StrTxtVal = TxtPass2.Text.Trim
+                        intErrNumber = CLS99999.FncTextChk(StrTxtVal, True, 32, 1, StrGetErr)
                 End Select
-                If StrErrNumber <> 0 Then
-                    Select Case StrErrNumber
+                If intErrNumber <> 0 Then
+                    Select Case intErrNumber
                         Case -1 : StrGetErrCode = "00009"
                         Case -2 : StrGetErrCode = "00012"
                         Case -3 : StrGetErrCode = "00004"
@@ -468,11 +466,11 @@ Public Class Digiv00901F
                 Else
                     Select Case intCnt
                         Case 1
-                            TxtAdminName.Text = StrTxtVal.ToString
+                            TxtAdminName.Text = StrTxtVal
                         Case 2
-                            TxtPass1.Text = StrTxtVal.ToString
+                            TxtPass1.Text = StrTxtVal
                         Case 3
-                            TxtPass2.Text = StrTxtVal.ToString
+                            TxtPass2.Text = StrTxtVal
                     End Select
                 End If
             Next

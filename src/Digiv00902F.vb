@@ -13,18 +13,18 @@ Public Class Digiv00902F
     '************************************************************************************************
     Private Sub Digiv00902F_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        Dim KeyCode As Integer
+        Dim intMsgRet As Integer
         Dim Mess As String = ""
 
         Try
             If Trim(TxtAdminName.Text) <> "" Then
                 If CmdSave.Enabled = True Then
-                    KeyCode = CLS99999.FncReadErrMsg("00001", Mess)
-                    Select Case KeyCode
-                        Case 7
-                        Case 2
+                    intMsgRet = CLS99999.FncReadErrMsg("00001", Mess)
+                    Select Case intMsgRet
+                        Case vbNo
+                        Case vbCancel
                             e.Cancel = True
-                        Case 6
+                        Case vbYes
                             'パスワードのチェック
                             If Fnc_textChack() = False Then
                                 e.Cancel = True
@@ -37,7 +37,7 @@ Public Class Digiv00902F
                                         e.Cancel = True
                                     End If
                                 Else
-                                    KeyCode = CLS99999.FncReadErrMsg("00011", Mess)
+                                    Call CLS99999.FncReadErrMsg("00011", Mess)
                                     TxtOldPass.Text = ""
                                     TxtNewPass1.Text = ""
                                     TxtNewPass2.Text = ""
@@ -158,8 +158,8 @@ Public Class Digiv00902F
     '************************************************************************************************
     Private Sub CmdEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEnd.Click
         Try
-            Using fsei As New Digiv00902F
-                fsei.Close()
+            Using frm As New Digiv00902F
+                frm.Close()
             End Using
         Catch ex As Exception
             CLS99999.FncRebootErrMsg("DigiV00902F.CmdEnd_Click", Err.Description, "")
@@ -176,7 +176,6 @@ Public Class Digiv00902F
     '************************************************************************************************
     Private Sub CmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSave.Click
 
-        Dim KeyCode As Integer
         Dim Message As String = ""
         Try
 
@@ -191,7 +190,7 @@ Public Class Digiv00902F
                     ClickFlag = 1
                 End If
             Else
-                KeyCode = CLS99999.FncReadErrMsg("00011", Message)
+                Call CLS99999.FncReadErrMsg("00011", Message)
                 TxtOldPass.Text = ""
                 TxtNewPass1.Text = ""
                 TxtNewPass2.Text = ""
@@ -214,7 +213,7 @@ Public Class Digiv00902F
     '************************************************************************************************
     Private Sub Meisai_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtOldPass.GotFocus, TxtNewPass1.GotFocus, TxtNewPass2.GotFocus, TxtAdminName.GotFocus
         Try
-            If sender.Text.Trim.ToString <> "" Then
+            If sender.Text.Trim <> "" Then
                 sender.SelectAll()
             End If
             Select Case sender.name
@@ -257,7 +256,6 @@ Public Class Digiv00902F
     '*　備考：  
     '************************************************************************************************
     Private Function FunWriteChange() As Boolean
-        Dim ret As Integer
         Dim Message As String = ""
 
         Try
@@ -359,7 +357,7 @@ Public Class Digiv00902F
                 End With
 
             Else
-                ret = CLS99999.FncReadErrMsg("00027", Message)
+                Call CLS99999.FncReadErrMsg("00027", Message)
                 TxtNewPass1.Text = ""
                 TxtNewPass2.Text = ""
                 TxtNewPass1.Focus()
@@ -380,18 +378,6 @@ Public Class Digiv00902F
     '*　備考：  
     '************************************************************************************************
     Private Function FunCheckOldPassWord() As Boolean
-
-        Dim Message As String
-        Dim ret As Integer
-        Dim KeyCode As Integer = 0
-        Dim tmpMess3, tmpMess4 As String
-        Dim tmpMess5 As String
-        Dim C As Integer
-
-        Message = ""
-        tmpMess3 = ""
-        tmpMess4 = ""
-        C = 0
 
         Try
 
@@ -584,65 +570,63 @@ Public Class Digiv00902F
     '************************************************************************************************
     Private Function Fnc_textChack() As Boolean
 
-        Dim Message As String
+        Dim strValue As String
         Dim ret As Integer
-        Dim KeyCode As Integer = 0
-        Dim tmpMess3, tmpMess4 As String
-        Dim tmpMess5 As String
-        Dim C As Integer
+        Dim strMsgCd, strMsg As String
+        Dim intCnt As Integer
 
-        Message = ""
-        tmpMess3 = ""
-        tmpMess4 = ""
-        C = 0
+        strValue = ""
+        strMsgCd = ""
+        strMsg = ""
+        intCnt = 0
 
         Try
 
             Fnc_textChack = False
 
-            For C = 1 To 4
+            For intCnt = 1 To 4
 
-                Select Case C
+                Select Case intCnt
 
                     Case 1
-                        Message = TxtAdminName.Text.Trim.ToString
-                        ret = CLS99999.FncTextChk(Message, False, 32, 0, tmpMess4)
+                        strValue = TxtAdminName.Text.Trim
+                        ret = CLS99999.FncTextChk(strValue, False, 32, 0, strMsg)
                     Case 2
-                        Message = TxtOldPass.Text.Trim.ToString
-                        ret = CLS99999.FncTextChk(Message, True, 32, 1, tmpMess4)
+                        strValue = TxtOldPass.Text.Trim
+                        ret = CLS99999.FncTextChk(strValue, True, 32, 1, strMsg)
                     Case 3
-                        Message = TxtNewPass1.Text.Trim.ToString
-                        ret = CLS99999.FncTextChk(Message, True, 32, 1, tmpMess4)
+                        strValue = TxtNewPass1.Text.Trim
+                        ret = CLS99999.FncTextChk(strValue, True, 32, 1, strMsg)
                     Case 4
-                        Message = TxtNewPass2.Text.Trim.ToString
-                        ret = CLS99999.FncTextChk(Message, True, 32, 1, tmpMess4)
+                        strValue = TxtNewPass2.Text.Trim
+                        ret = CLS99999.FncTextChk(strValue, True, 32, 1, strMsg)
 
                 End Select
 
                 If ret = 0 Then
-                    Select Case C
+                    Select Case intCnt
                         Case 1
-                            TxtAdminName.Text = Message.ToString.Trim
+                            TxtAdminName.Text = strValue
                         Case 2
-                            TxtOldPass.Text = Message.ToString.Trim
+                            TxtOldPass.Text = strValue
                         Case 3
-                            TxtNewPass1.Text = Message.ToString.Trim
+                            TxtNewPass1.Text = strValue
                         Case 4
-                            TxtNewPass2.Text = Message.ToString.Trim
+                            TxtNewPass2.Text = strValue
                     End Select
                 Else
                     Select Case ret
                         Case -1
-                            tmpMess3 = "00009"
+                            strMsgCd = "00009"
                         Case -2
-                            tmpMess3 = "00012"
+                            strMsgCd = "00012"
                         Case -3
-                            tmpMess3 = "00004"
+                            strMsgCd = "00004"
                         Case -4
-                            tmpMess3 = "00019"
+                            strMsgCd = "00019"
                     End Select
-                    KeyCode = CLS99999.FncReadErrMsg(tmpMess3, tmpMess4)
-                    Select Case C
+                    Call CLS99999.FncReadErrMsg(strMsgCd, strMsg)
+                    Select Case intCnt
                         Case 1
                             TxtAdminName.Focus()
                         Case 2

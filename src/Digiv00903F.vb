@@ -1,4 +1,3 @@
-Imports System.Drawing.Printing
 Public Class Digiv00903F
     Public DigiV00900F As New DigiV00900F
 
@@ -34,13 +33,13 @@ Public Class Digiv00903F
 #End Region
 #Region "フォームロードイベント"
     Private Sub Digiv00903F_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim strMood As String = ""
+        Dim strMsg As String = ""
         'フォームコントロールの背景設定
-        CLS99999.FncFormCtlMuteSet(Me, strMood)
-        LblAdminName.Font = New Font(LblAdminName.Font.Name.ToString, LblAdminName.Font.Size, FontStyle.Bold)
-        LblPass.Font = New Font(LblPass.Font.Name.ToString, LblPass.Font.Size, FontStyle.Bold)
-        CmdDelete.Font = New Font(CmdDelete.Font.Name.ToString, CmdDelete.Font.Size, FontStyle.Bold)
-        CmdEnd.Font = New Font(CmdEnd.Font.Name.ToString, CmdEnd.Font.Size, FontStyle.Bold)
+        CLS99999.FncFormCtlMuteSet(Me, strMsg)
+        LblAdminName.Font = New Font(LblAdminName.Font.Name, LblAdminName.Font.Size, FontStyle.Bold)
+        LblPass.Font = New Font(LblPass.Font.Name, LblPass.Font.Size, FontStyle.Bold)
+        CmdDelete.Font = New Font(CmdDelete.Font.Name, CmdDelete.Font.Size, FontStyle.Bold)
+        CmdEnd.Font = New Font(CmdEnd.Font.Name, CmdEnd.Font.Size, FontStyle.Bold)
 
         Select Case DigiV00900F.AdminNameFlag
             Case 1
@@ -76,7 +75,7 @@ Public Class Digiv00903F
 #Region "フォーカス挿入イベント"
     Private Sub Meisai_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPass.GotFocus, TxtAdminName.GotFocus
         Try
-            If sender.Text.Trim.ToString <> "" Then
+            If sender.Text.Trim <> "" Then
                 'テキスト選択中にする
                 sender.SelectAll()
             End If
@@ -92,7 +91,6 @@ Public Class Digiv00903F
     End Sub
 #End Region
     Private Sub CmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdDelete.Click
-        Dim RetCB As Integer
         Dim strMessage As String = ""
         Try
             Select Case DigiV00900F.AdminNameFlag
@@ -105,7 +103,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass1
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -117,7 +115,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass1
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -131,7 +129,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass2
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -143,7 +141,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass2
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -157,7 +155,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass3
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -169,7 +167,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass3
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -183,7 +181,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass4
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -195,7 +193,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass4
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -209,7 +207,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass5
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -221,7 +219,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass5
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -235,7 +233,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass6
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -247,7 +245,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass6
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -261,7 +259,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass7
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -273,7 +271,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass7
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -287,7 +285,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass8
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -299,7 +297,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass8
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -313,7 +311,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass9
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -325,7 +323,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass9
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -339,7 +337,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass10
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -351,7 +349,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass10
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -365,7 +363,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass11
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -377,7 +375,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass11
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -391,7 +389,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass12
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
@@ -403,7 +401,7 @@ Public Class Digiv00903F
                             TxtPass.Text = CLS99999.grGeneral.StrAdminPass12
                             CmdDelete.Enabled = False
                         Else
-                            RetCB = CLS99999.FncReadErrMsg("00011", strMessage)
+                            Call CLS99999.FncReadErrMsg("00011", strMessage)
                             TxtPass.Text = ""
                             TxtPass.Focus()
                         End If
